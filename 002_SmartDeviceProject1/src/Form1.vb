@@ -170,7 +170,21 @@ Public Class form1
     End Sub
 
     Private Sub ScanDO()
+        Dim val As UInt16
+        Dim b As Byte
 
+        ' Coils 11 to 18 feed the eight indicators in order; DO0off stands where 001 has DO7.
+        ' Only a value of 1 shows red; any other value shows black.
+        val = 11
+        For Each indicator As System.Windows.Forms.Label In New System.Windows.Forms.Label() {DO0, DO1, DO2, DO3, DO4, DO5, DO6, DO0off}
+            UserGetCoil(val, b)
+            If b = 1 Then
+                indicator.BackColor = System.Drawing.Color.Red
+            Else
+                indicator.BackColor = System.Drawing.Color.Black
+            End If
+            val = val + 1
+        Next
     End Sub
 
 
