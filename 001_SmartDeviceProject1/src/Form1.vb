@@ -252,12 +252,13 @@ Public Class form1
 
 
     Private Sub Button9_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button9.Click
-        ' Convert.ToInt16 throws on text that is empty, not a number, or outside -32768 to 32767.
-        Dim time_int As Int16 = Convert.ToInt16(TextBox1.Text)
+        Dim time_int As Int16
         ' Only 1 to 249 ms is taken as given. 0 and values of 250 or more run the timer at 250 ms,
-        ' so polling never gets slower than at startup. A negative entry only shows a message and
-        ' leaves the interval unchanged.
-        If (time_int < 250) And (time_int > 0) Then
+        ' so polling never gets slower than at startup. A negative entry, or text that is empty, not
+        ' a number, or outside -32768 to 32767, only shows a message and leaves the interval unchanged.
+        If Not Int16.TryParse(TextBox1.Text, time_int) Then
+            MsgBox("please input time>0")
+        ElseIf (time_int < 250) And (time_int > 0) Then
             Timer1.Interval = time_int
             UserSetReg_Short(Convert.ToUInt16(20), time_int)
         ElseIf (time_int < 0) Then

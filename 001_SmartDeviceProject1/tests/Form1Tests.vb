@@ -69,6 +69,26 @@ Public Class Form1Tests
             UserShare.UserGetReg_Short(20, register)
             Assert.Equal(entries(k), register)
         Next
+
+        ' Text that is not an Int16 only shows a message, closed here by a timer, and changes nothing.
+        Dim messages As Integer = 0
+        Dim closer As New System.Windows.Forms.Timer With {.Interval = 50, .Enabled = True}
+        AddHandler closer.Tick, Sub()
+                                    For Each box As Form In Application.OpenForms.Cast(Of Form)().Where(Function(f) TypeOf f IsNot SmartDeviceProject1.form1).ToList()
+                                        box.Close()
+                                        messages += 1
+                                    Next
+                                End Sub
+        Display.Timer1.Interval = 100
+        For Each entry As String In {"", "abc", "40000"}
+            Display.TextBox1.Text = entry
+            Display.Button9.PerformClick()
+            Assert.Equal(100, Display.Timer1.Interval)
+            UserShare.UserGetReg_Short(20, register)
+            Assert.Equal(Of Int16)(250, register)
+        Next
+        closer.Dispose()
+        Assert.Equal(3, messages)
     End Sub
 
 End Class

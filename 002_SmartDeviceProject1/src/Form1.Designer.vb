@@ -389,7 +389,7 @@ Partial Class form1
         Me.Label36.Location = New System.Drawing.Point(550, 186)
         Me.Label36.Name = "Label36"
         Me.Label36.Size = New System.Drawing.Size(36, 20)
-        Me.Label36.Text = "Label36"
+        Me.Label36.Text = "DO3"
         '
         'Label37
         '
