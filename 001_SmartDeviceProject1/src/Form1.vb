@@ -22,7 +22,7 @@ Public Class form1
     ''' </summary>
     Private Sub ScanAI()
         Dim int16_temp As Int16
-        UserGetReg_Short(Convert.ToUInt16(1), int16_temp)
+        UserGetReg_Short(1, int16_temp)
         If convert_7018(int16_temp) = -1 Then
             AI0.Text = "broken"
             AI0.BackColor = Color.Red
@@ -30,7 +30,7 @@ Public Class form1
             AI0.Text = float_str1(convert_7018(int16_temp), 1)
             AI0.BackColor = Color.Silver
         End If
-        UserGetReg_Short(Convert.ToUInt16(2), int16_temp)
+        UserGetReg_Short(2, int16_temp)
         If convert_7018(int16_temp) = -1 Then
             AI1.Text = "broken"
             AI1.BackColor = Color.Red
@@ -38,7 +38,7 @@ Public Class form1
             AI1.Text = float_str1(convert_7018(int16_temp), 1)
             AI1.BackColor = Color.Silver
         End If
-        UserGetReg_Short(Convert.ToUInt16(3), int16_temp)
+        UserGetReg_Short(3, int16_temp)
         If convert_7018(int16_temp) = -1 Then
             AI2.Text = "broken"
             AI2.BackColor = Color.Red
@@ -46,7 +46,7 @@ Public Class form1
             AI2.Text = float_str1(convert_7018(int16_temp), 1)
             AI2.BackColor = Color.Silver
         End If
-        UserGetReg_Short(Convert.ToUInt16(4), int16_temp)
+        UserGetReg_Short(4, int16_temp)
         If convert_7018(int16_temp) = -1 Then
             AI3.Text = "broken"
             AI3.BackColor = Color.Red
@@ -54,7 +54,7 @@ Public Class form1
             AI3.Text = float_str1(convert_7018(int16_temp), 1)
             AI3.BackColor = Color.Silver
         End If
-        UserGetReg_Short(Convert.ToUInt16(5), int16_temp)
+        UserGetReg_Short(5, int16_temp)
         If convert_7018(int16_temp) = -1 Then
             AI4.Text = "broken"
             AI4.BackColor = Color.Red
@@ -62,7 +62,7 @@ Public Class form1
             AI4.Text = float_str1(convert_7018(int16_temp), 1)
             AI4.BackColor = Color.Silver
         End If
-        UserGetReg_Short(Convert.ToUInt16(6), int16_temp)
+        UserGetReg_Short(6, int16_temp)
         If convert_7018(int16_temp) = -1 Then
             AI5.Text = "broken"
             AI5.BackColor = Color.Red
@@ -70,7 +70,7 @@ Public Class form1
             AI5.Text = float_str1(convert_7018(int16_temp), 1)
             AI5.BackColor = Color.Silver
         End If
-        UserGetReg_Short(Convert.ToUInt16(7), int16_temp)
+        UserGetReg_Short(7, int16_temp)
         If convert_7018(int16_temp) = -1 Then
             AI6.Text = "broken"
             AI6.BackColor = Color.Red
@@ -78,7 +78,7 @@ Public Class form1
             AI6.Text = float_str1(convert_7018(int16_temp), 1)
             AI6.BackColor = Color.Silver
         End If
-        UserGetReg_Short(Convert.ToUInt16(8), int16_temp)
+        UserGetReg_Short(8, int16_temp)
         If convert_7018(int16_temp) = -1 Then
             AI7.Text = "broken"
             AI7.BackColor = Color.Red
@@ -86,7 +86,7 @@ Public Class form1
             AI7.Text = float_str1(convert_7018(int16_temp), 1)
             AI7.BackColor = Color.Silver
         End If
-        UserGetReg_Short(Convert.ToUInt16(9), int16_temp)
+        UserGetReg_Short(9, int16_temp)
         If convert_7018(int16_temp) = -1 Then
             AI8.Text = "broken"
             AI8.BackColor = Color.Red
@@ -94,7 +94,7 @@ Public Class form1
             AI8.Text = float_str1(convert_7018(int16_temp), 1)
             AI8.BackColor = Color.Silver
         End If
-        UserGetReg_Short(Convert.ToUInt16(10), int16_temp)
+        UserGetReg_Short(10, int16_temp)
         If convert_7018(int16_temp) = -1 Then
             AI9.Text = "broken"
             AI9.BackColor = Color.Red
@@ -109,49 +109,49 @@ Public Class form1
     ''' </summary>
     Private Sub ScanDO()
         Dim temp As Byte
-        UserGetCoil(Convert.ToUInt16(11), temp)
+        UserGetCoil(11, temp)
         If temp = 1 Then
             DO0.BackColor = Color.Red
         Else
             DO0.BackColor = Color.Black
         End If
-        UserGetCoil(Convert.ToUInt16(12), temp)
+        UserGetCoil(12, temp)
         If temp = 1 Then
             DO1.BackColor = Color.Red
         Else
             DO1.BackColor = Color.Black
         End If
-        UserGetCoil(Convert.ToUInt16(13), temp)
+        UserGetCoil(13, temp)
         If temp = 1 Then
             DO2.BackColor = Color.Red
         Else
             DO2.BackColor = Color.Black
         End If
-        UserGetCoil(Convert.ToUInt16(14), temp)
+        UserGetCoil(14, temp)
         If temp = 1 Then
             DO3.BackColor = Color.Red
         Else
             DO3.BackColor = Color.Black
         End If
-        UserGetCoil(Convert.ToUInt16(15), temp)
+        UserGetCoil(15, temp)
         If temp = 1 Then
             DO4.BackColor = Color.Red
         Else
             DO4.BackColor = Color.Black
         End If
-        UserGetCoil(Convert.ToUInt16(16), temp)
+        UserGetCoil(16, temp)
         If temp = 1 Then
             DO5.BackColor = Color.Red
         Else
             DO5.BackColor = Color.Black
         End If
-        UserGetCoil(Convert.ToUInt16(17), temp)
+        UserGetCoil(17, temp)
         If temp = 1 Then
             DO6.BackColor = Color.Red
         Else
             DO6.BackColor = Color.Black
         End If
-        UserGetCoil(Convert.ToUInt16(18), temp)
+        UserGetCoil(18, temp)
         If temp = 1 Then
             DO7.BackColor = Color.Red
         Else
@@ -226,28 +226,28 @@ Public Class form1
     ''' shows the new state on the next tick.
     ''' </summary>
     Private Sub DO0On_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DO0On.Click
-        UserSetCoil(Convert.ToUInt16(11), 1)
+        UserSetCoil(11, 1)
     End Sub
     Private Sub DO1On_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DO1On.Click
-        UserSetCoil(Convert.ToUInt16(12), 1)
+        UserSetCoil(12, 1)
     End Sub
     Private Sub DO2On_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DO2On.Click
-        UserSetCoil(Convert.ToUInt16(13), 1)
+        UserSetCoil(13, 1)
     End Sub
     Private Sub DO3On_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DO3On.Click
-        UserSetCoil(Convert.ToUInt16(14), 1)
+        UserSetCoil(14, 1)
     End Sub
     Private Sub DO0off_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DO0off.Click
-        UserSetCoil(Convert.ToUInt16(11), 0)
+        UserSetCoil(11, 0)
     End Sub
     Private Sub DO1off_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DO1off.Click
-        UserSetCoil(Convert.ToUInt16(12), 0)
+        UserSetCoil(12, 0)
     End Sub
     Private Sub DO2off_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DO2off.Click
-        UserSetCoil(Convert.ToUInt16(13), 0)
+        UserSetCoil(13, 0)
     End Sub
     Private Sub DO3off_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DO3off.Click
-        UserSetCoil(Convert.ToUInt16(14), 0)
+        UserSetCoil(14, 0)
     End Sub
 
 
@@ -260,12 +260,12 @@ Public Class form1
             MsgBox("please input time>0")
         ElseIf (time_int < 250) And (time_int > 0) Then
             Timer1.Interval = time_int
-            UserSetReg_Short(Convert.ToUInt16(20), time_int)
+            UserSetReg_Short(20, time_int)
         ElseIf (time_int < 0) Then
             MsgBox("please input time>0")
         Else
             Timer1.Interval = 250
-            UserSetReg_Short(Convert.ToUInt16(20), time_int)
+            UserSetReg_Short(20, time_int)
         End If
     End Sub
 
