@@ -165,13 +165,13 @@ Public Class form1
     ''' divides to exactly -1, since -24 and -23 give -1.005 and -0.963, so a reading never collides
     ''' with the marker.
     ''' </summary>
-    Private Function convert_7018(ByVal float_val As Int16) As Single
-        If float_val >= 32767 Then
+    Private Function convert_7018(ByVal raw_val As Int16) As Single
+        If raw_val >= 32767 Then
             convert_7018 = -1
-        ElseIf float_val <= -32768 Then
+        ElseIf raw_val <= -32768 Then
             convert_7018 = -1
         Else
-            convert_7018 = CType(float_val / 23.88, Single)
+            convert_7018 = CType(raw_val / 23.88, Single)
         End If
     End Function
 

@@ -193,15 +193,15 @@ Public Class form1
     ''' The two extreme Short values map to -1. Others are divided by 23.88 and rounded to a whole
     ''' number, e.g. 100 / 23.88 = 4.19 gives 4.
     ''' </summary>
-    Private Function convert_7018(ByVal float_val As Short) As Single
-        If float_val >= 32767 Then
-            float_val = -1
-        ElseIf float_val <= -32768 Then
-            float_val = -1
+    Private Function convert_7018(ByVal raw_val As Short) As Single
+        If raw_val >= 32767 Then
+            raw_val = -1
+        ElseIf raw_val <= -32768 Then
+            raw_val = -1
         Else
-            float_val = CType(float_val / (23.88), Int16)
+            raw_val = CType(raw_val / (23.88), Int16)
         End If
-        Return float_val
+        Return raw_val
     End Function
 
     Private Function float_str1(ByVal float_val As Single, ByVal dot_num As Byte) As String
