@@ -181,7 +181,7 @@ Public Class form1
     ''' </summary>
     Private Function float_str1(ByVal float_val As Single, ByVal dot_num As Byte) As String
         Dim i As Int16
-        Dim j As Int16
+        Dim dot_index As Int16
         Dim num As Int16
         Dim string_val As String
         Dim string_val1 As String
@@ -191,21 +191,21 @@ Public Class form1
         If dot_num > 6 Then dot_num = 6
         string_val = float_val.ToString
         num = string_val.Length
-        j = -1
+        dot_index = -1
         For i = 0 To num - 1
             If string_val.Substring(i, 1) = "." Then
-                j = i
+                dot_index = i
                 Exit For
             End If
         Next
-        If j <> -1 Then
+        If dot_index <> -1 Then
             ' Enough digits follow the point to cut at dot_num; otherwise the else branch pads
             ' with zeros.
-            If j < string_val.Length - dot_num Then
-                string_val1 = string_val.Substring(0, j + 1 + dot_num)
+            If dot_index < string_val.Length - dot_num Then
+                string_val1 = string_val.Substring(0, dot_index + 1 + dot_num)
             Else
                 ' Count of missing digits, e.g. "12.3" with 3 places: 2 + 1 + 3 - 4 = 2 zeros.
-                num = j + 1 + dot_num - string_val.Length
+                num = dot_index + 1 + dot_num - string_val.Length
                 string_val1 = string_val
                 For i = 0 To num - 1
                     string_val1 = string_val1 & "0"
