@@ -30,16 +30,13 @@ Public Class form1
     'ScanDO
 
     Private Sub ScanAI()
-        Dim mystring As String
-        Dim val As UInt16
         Dim a As Int16
         Dim b As Byte
 
         'AI0
-        val = 1
         ' Addresses run one above the channel number: AI0 is read from 1 and AI9 from 10. The Byte
         ' reading is widened into the Short that convert_7018 takes.
-        UserGetCoil(val, b)
+        UserGetCoil(1, b)
         a = b
 
         ' A result of -1 means "broken"; any other value is shown with one decimal place.
@@ -47,124 +44,105 @@ Public Class form1
             AI0.Text = "broken"
             AI0.BackColor = System.Drawing.Color.Red
         Else
-            mystring = float_str1(convert_7018(a), 1)
-            AI0.Text = mystring
+            AI0.Text = float_str1(convert_7018(a), 1)
         End If
 
         'AI1
-        val = 2
-        UserGetCoil(val, b)
+        UserGetCoil(2, b)
         a = b
 
         If convert_7018(a) = -1 Then
             AI1.Text = "broken"
             AI1.BackColor = System.Drawing.Color.Red
         Else
-            mystring = float_str1(convert_7018(a), 1)
-            AI1.Text = mystring
+            AI1.Text = float_str1(convert_7018(a), 1)
         End If
 
         'AI2
-        val = 3
-        UserGetCoil(val, b)
+        UserGetCoil(3, b)
         a = b
 
         If convert_7018(a) = -1 Then
             AI2.Text = "broken"
             AI2.BackColor = System.Drawing.Color.Red
         Else
-            mystring = float_str1(convert_7018(a), 1)
-            AI2.Text = mystring
+            AI2.Text = float_str1(convert_7018(a), 1)
         End If
 
         'AI3
-        val = 4
-        UserGetCoil(val, b)
+        UserGetCoil(4, b)
         a = b
 
         If convert_7018(a) = -1 Then
             AI3.Text = "broken"
             AI3.BackColor = System.Drawing.Color.Red
         Else
-            mystring = float_str1(convert_7018(a), 1)
-            AI3.Text = mystring
+            AI3.Text = float_str1(convert_7018(a), 1)
         End If
 
         'AI4
-        val = 5
-        UserGetCoil(val, b)
+        UserGetCoil(5, b)
         a = b
 
         If convert_7018(a) = -1 Then
             AI4.Text = "broken"
             AI4.BackColor = System.Drawing.Color.Red
         Else
-            mystring = float_str1(convert_7018(a), 1)
-            AI4.Text = mystring
+            AI4.Text = float_str1(convert_7018(a), 1)
         End If
 
         'AI5
-        val = 6
-        UserGetCoil(val, b)
+        UserGetCoil(6, b)
         a = b
 
         If convert_7018(a) = -1 Then
             AI5.Text = "broken"
             AI5.BackColor = System.Drawing.Color.Red
         Else
-            mystring = float_str1(convert_7018(a), 1)
-            AI5.Text = mystring
+            AI5.Text = float_str1(convert_7018(a), 1)
         End If
         'AI6
-        val = 7
-        UserGetCoil(val, b)
+        UserGetCoil(7, b)
         a = b
 
         If convert_7018(a) = -1 Then
             AI6.Text = "broken"
             AI6.BackColor = System.Drawing.Color.Red
         Else
-            mystring = float_str1(convert_7018(a), 1)
-            AI6.Text = mystring
+            AI6.Text = float_str1(convert_7018(a), 1)
         End If
 
         'AI7
-        val = 8
-        UserGetCoil(val, b)
+        UserGetCoil(8, b)
         a = b
 
         If convert_7018(a) = -1 Then
             AI7.Text = "broken"
             AI7.BackColor = System.Drawing.Color.Red
         Else
-            mystring = float_str1(convert_7018(a), 1)
-            AI7.Text = mystring
+            AI7.Text = float_str1(convert_7018(a), 1)
         End If
 
         'AI8
-        val = 9
-        UserGetCoil(val, b)
+        UserGetCoil(9, b)
         a = b
 
         If convert_7018(a) = -1 Then
             AI8.Text = "broken"
             AI8.BackColor = System.Drawing.Color.Red
         Else
-            mystring = float_str1(convert_7018(a), 1)
-            AI8.Text = mystring
+            AI8.Text = float_str1(convert_7018(a), 1)
         End If
 
         'AI9
-        val = 10
-        UserGetCoil(val, b)
+        UserGetCoil(10, b)
         a = b
 
         If convert_7018(a) = -1 Then
             AI9.Text = "broken"
             AI9.BackColor = System.Drawing.Color.Red
         Else
-            mystring = float_str1(convert_7018(a), 1)
-            AI9.Text = mystring
+            AI9.Text = float_str1(convert_7018(a), 1)
         End If
 
     End Sub
@@ -199,7 +177,7 @@ Public Class form1
         ElseIf raw_val <= -32768 Then
             raw_val = -1
         Else
-            raw_val = CType(raw_val / (23.88), Int16)
+            raw_val = CType(raw_val / 23.88, Int16)
         End If
         Return raw_val
     End Function
@@ -214,7 +192,7 @@ Public Class form1
         If ((float_val > 0) And (float_val < 0.000001)) Then
             float_val = 0
         End If
-        If ((float_val < 0) And (float_val > (0 - 0.000001))) Then
+        If ((float_val < 0) And (float_val > -0.000001)) Then
             float_val = 0
         End If
 
