@@ -30,133 +30,133 @@ Public Class form1
     'ScanDO
 
     Private Sub ScanAI()
-        Dim a As Int16
-        Dim b As Byte
+        Dim raw_val As Int16
+        Dim coil_val As Byte
 
         'AI0
         ' Addresses run one above the channel number: AI0 is read from 1 and AI9 from 10. The Byte
         ' reading is widened into the Short that convert_7018 takes.
-        UserGetCoil(1, b)
-        a = b
+        UserGetCoil(1, coil_val)
+        raw_val = coil_val
 
         ' A result of -1 means "broken"; any other value is shown with one decimal place.
-        If convert_7018(a) = -1 Then
+        If convert_7018(raw_val) = -1 Then
             AI0.Text = "broken"
             AI0.BackColor = System.Drawing.Color.Red
         Else
-            AI0.Text = float_str1(convert_7018(a), 1)
+            AI0.Text = float_str1(convert_7018(raw_val), 1)
         End If
 
         'AI1
-        UserGetCoil(2, b)
-        a = b
+        UserGetCoil(2, coil_val)
+        raw_val = coil_val
 
-        If convert_7018(a) = -1 Then
+        If convert_7018(raw_val) = -1 Then
             AI1.Text = "broken"
             AI1.BackColor = System.Drawing.Color.Red
         Else
-            AI1.Text = float_str1(convert_7018(a), 1)
+            AI1.Text = float_str1(convert_7018(raw_val), 1)
         End If
 
         'AI2
-        UserGetCoil(3, b)
-        a = b
+        UserGetCoil(3, coil_val)
+        raw_val = coil_val
 
-        If convert_7018(a) = -1 Then
+        If convert_7018(raw_val) = -1 Then
             AI2.Text = "broken"
             AI2.BackColor = System.Drawing.Color.Red
         Else
-            AI2.Text = float_str1(convert_7018(a), 1)
+            AI2.Text = float_str1(convert_7018(raw_val), 1)
         End If
 
         'AI3
-        UserGetCoil(4, b)
-        a = b
+        UserGetCoil(4, coil_val)
+        raw_val = coil_val
 
-        If convert_7018(a) = -1 Then
+        If convert_7018(raw_val) = -1 Then
             AI3.Text = "broken"
             AI3.BackColor = System.Drawing.Color.Red
         Else
-            AI3.Text = float_str1(convert_7018(a), 1)
+            AI3.Text = float_str1(convert_7018(raw_val), 1)
         End If
 
         'AI4
-        UserGetCoil(5, b)
-        a = b
+        UserGetCoil(5, coil_val)
+        raw_val = coil_val
 
-        If convert_7018(a) = -1 Then
+        If convert_7018(raw_val) = -1 Then
             AI4.Text = "broken"
             AI4.BackColor = System.Drawing.Color.Red
         Else
-            AI4.Text = float_str1(convert_7018(a), 1)
+            AI4.Text = float_str1(convert_7018(raw_val), 1)
         End If
 
         'AI5
-        UserGetCoil(6, b)
-        a = b
+        UserGetCoil(6, coil_val)
+        raw_val = coil_val
 
-        If convert_7018(a) = -1 Then
+        If convert_7018(raw_val) = -1 Then
             AI5.Text = "broken"
             AI5.BackColor = System.Drawing.Color.Red
         Else
-            AI5.Text = float_str1(convert_7018(a), 1)
+            AI5.Text = float_str1(convert_7018(raw_val), 1)
         End If
         'AI6
-        UserGetCoil(7, b)
-        a = b
+        UserGetCoil(7, coil_val)
+        raw_val = coil_val
 
-        If convert_7018(a) = -1 Then
+        If convert_7018(raw_val) = -1 Then
             AI6.Text = "broken"
             AI6.BackColor = System.Drawing.Color.Red
         Else
-            AI6.Text = float_str1(convert_7018(a), 1)
+            AI6.Text = float_str1(convert_7018(raw_val), 1)
         End If
 
         'AI7
-        UserGetCoil(8, b)
-        a = b
+        UserGetCoil(8, coil_val)
+        raw_val = coil_val
 
-        If convert_7018(a) = -1 Then
+        If convert_7018(raw_val) = -1 Then
             AI7.Text = "broken"
             AI7.BackColor = System.Drawing.Color.Red
         Else
-            AI7.Text = float_str1(convert_7018(a), 1)
+            AI7.Text = float_str1(convert_7018(raw_val), 1)
         End If
 
         'AI8
-        UserGetCoil(9, b)
-        a = b
+        UserGetCoil(9, coil_val)
+        raw_val = coil_val
 
-        If convert_7018(a) = -1 Then
+        If convert_7018(raw_val) = -1 Then
             AI8.Text = "broken"
             AI8.BackColor = System.Drawing.Color.Red
         Else
-            AI8.Text = float_str1(convert_7018(a), 1)
+            AI8.Text = float_str1(convert_7018(raw_val), 1)
         End If
 
         'AI9
-        UserGetCoil(10, b)
-        a = b
+        UserGetCoil(10, coil_val)
+        raw_val = coil_val
 
-        If convert_7018(a) = -1 Then
+        If convert_7018(raw_val) = -1 Then
             AI9.Text = "broken"
             AI9.BackColor = System.Drawing.Color.Red
         Else
-            AI9.Text = float_str1(convert_7018(a), 1)
+            AI9.Text = float_str1(convert_7018(raw_val), 1)
         End If
 
     End Sub
 
     Private Sub ScanDO()
         Dim val As UInt16
-        Dim b As Byte
+        Dim coil_val As Byte
 
         ' Coils 11 to 18 feed the eight indicators in order; DO0off stands where 001 has DO7.
         ' Only a value of 1 shows red; any other value shows black.
         val = 11
         For Each indicator As System.Windows.Forms.Label In New System.Windows.Forms.Label() {DO0, DO1, DO2, DO3, DO4, DO5, DO6, DO0off}
-            UserGetCoil(val, b)
-            If b = 1 Then
+            UserGetCoil(val, coil_val)
+            If coil_val = 1 Then
                 indicator.BackColor = System.Drawing.Color.Red
             Else
                 indicator.BackColor = System.Drawing.Color.Black
