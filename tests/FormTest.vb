@@ -53,8 +53,10 @@ Public MustInherit Class FormTest
         NextTick()
     End Sub
 
+    ' Deletes the table too, so that no run leaves it behind; the next test's first call makes it anew.
     Public Sub Dispose() Implements IDisposable.Dispose
         Display.Dispose()
+        File.Delete(TablePath)
     End Sub
 
 End Class
